@@ -30,10 +30,11 @@ Public Class main
         reset()
 
         ' This path is relative to the working directory, and every file found in it becomes a
-        ' candidate for the three-second sound.
+        ' candidate for the three-second sound. An absent folder gives none.
         Dim dir As New System.IO.DirectoryInfo(".\wav\")
         'on récupère la liste de tous les fichiers 
-        Dim files() As System.IO.FileInfo = dir.GetFiles()
+        Dim files() As System.IO.FileInfo = If(dir.Exists, dir.GetFiles(), New System.IO.FileInfo() {})
+        Randomize()
 
         Dim mafile As IO.FileInfo
 

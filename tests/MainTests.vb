@@ -86,14 +86,17 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub EmptyWavFolderLeavesTheLastCueSilent()
+    Public Sub AbsentOrEmptyWavFolderLeavesTheLastCueSilent()
         Dim here = Environment.CurrentDirectory
-        Environment.CurrentDirectory = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName(), "wav")).Parent.FullName
+        Environment.CurrentDirectory = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
         Try
-            Dim f = Counter("0", "03")
-            Fire(f.btnGo, "OnClick")
-            Fire(f.TimerVoix, "OnTick")
-            Assert.Null(Played(f))
+            For Each folder In {"absent", "empty"}
+                Dim f = Counter("0", "03")
+                Fire(f.btnGo, "OnClick")
+                Fire(f.TimerVoix, "OnTick")
+                Assert.Null(Played(f))
+                IO.Directory.CreateDirectory("wav")
+            Next
         Finally
             Environment.CurrentDirectory = here
         End Try
