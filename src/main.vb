@@ -106,10 +106,10 @@ Public Class main
             ' appel des différents messages
             If lblTemps.Text = "01:01" Then
 
-                Dim CurrentDir As String = "./voix/prochain pilote dans 1 minute.wav" 'en supposant que l'exécutable soit dans le même dossier que le fichier
+                Dim SoundPath As String = "./voix/prochain pilote dans 1 minute.wav" 'en supposant que l'exécutable soit dans le même dossier que le fichier
                 'chemin du fichier son
                 Try
-                    sound = New System.Media.SoundPlayer(CurrentDir)
+                    sound = New System.Media.SoundPlayer(SoundPath)
                     sound.Play()
                 Catch ex As Exception
 
@@ -124,10 +124,10 @@ Public Class main
 
             If lblTemps.Text = "00:22" Then
 
-                Dim CurrentDir As String = "./voix/prochain pilote dans 20 secondes.wav" 'en supposant que l'exécutable soit dans le même dossier que le fichier
+                Dim SoundPath As String = "./voix/prochain pilote dans 20 secondes.wav" 'en supposant que l'exécutable soit dans le même dossier que le fichier
                 'chemin du fichier son
                 Try
-                    sound = New System.Media.SoundPlayer(CurrentDir)
+                    sound = New System.Media.SoundPlayer(SoundPath)
                     sound.Play()
                 Catch ex As Exception
 
