@@ -1,6 +1,3 @@
-Imports System.Media
-
-
 Public Class main
 
     Dim min As Integer
